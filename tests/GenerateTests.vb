@@ -1,0 +1,88 @@
+''' <summary>
+''' Generate's branches: each wall writer, each roof, one wall alone, Flat Wall and a bad field.
+''' Expected lines are worked out by hand from the inputs.
+''' </summary>
+Public Class GenerateTests
+    Private Shared Function Generate(d As FormDriver) As String()
+        Dim scad = FormDriver.NewPath("walls.SCAD")
+        d.Click("Button1", scad)
+        Assert.Equal("Process Complete", d.Text("Notes"))
+        Return File.ReadAllLines(scad)
+    End Function
+
+    <Fact>
+    Public Sub LogCabinWithNoRoofWritesLogsAtWallHeight()
+        Using d As New FormDriver()
+            d.Check("RadioButton3")
+            d.Find(Of ComboBox)("ComboBox1").SelectedIndex = 15
+            Dim lines = Generate(d)
+            Assert.Contains("//Building Style = Log Cabin", lines)
+            Assert.Contains("//Roof Angle = 0", lines)
+            Assert.Contains("//Log Diameter = 3.50", lines)
+            Assert.Contains("rooftype = ""No Roof"";", lines)
+            Assert.Contains("peakheight = wallheight ;", lines)
+            Assert.Contains("   cylinder(h= 80.00, r=1.75, $fn=32);", lines)
+            Assert.Contains("   cylinder(h=40.00, r=1.75, $fn=32);", lines)
+            Assert.DoesNotContain(lines, Function(l) l.Contains("loftheight"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BoardAndBattenWithSlopedRoofWritesGroovesAndRaisedBackWall()
+        Using d As New FormDriver()
+            d.Check("RadioButton5")
+            d.Find(Of ComboBox)("ComboBox1").SelectedIndex = 12
+            Dim lines = Generate(d)
+            Assert.Contains("//Roof Pitch = Sloped - 30.00°", lines)
+            Assert.Contains("//Batten % = 8", lines)
+            ' 35 + sin(30° with Pi = 3.141592) × 40
+            Assert.StartsWith("backwallheight = 54.999996", lines.Single(Function(l) l.StartsWith("backwallheight")))
+            Assert.Contains("peakheight = wallheight + tan(30.00) * (houselength);", lines)
+            ' 80 / 6 leaves 2.00 over, 1.00 at each end, less half of 8% of 6: grooves at 0.76,
+            ' 6.76 … 78.76, fourteen on the south wall and fourteen on the north.
+            Assert.Equal(28, lines.Count(Function(l) l = "      cube([0.48, 0.48, 35.00]);"))
+            Assert.Contains("   translate([0.76, 0, 0])", lines)
+            Assert.Contains("   translate([78.76, 39.52, 0])", lines)
+            ' Along the 40 long side walls: 40 / 6 leaves 4.00 over, so the first groove is at 1.76.
+            Assert.Contains("   translate([79.52, 1.76, 0])", lines)
+            Assert.Contains("   translate([0, 37.76, 0])", lines)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OneWallChosenWritesOnlyThatWall()
+        Using d As New FormDriver()
+            d.Check("RadioButton8")
+            Dim lines = Generate(d)
+            Assert.Contains("//East Wall Checked = True", lines)
+            Assert.Contains("//right (East) wall", lines)
+            Assert.DoesNotContain("//front (South) wall", lines)
+            Assert.DoesNotContain("//back (North)  all", lines)
+            Assert.DoesNotContain("//left (West) wall", lines)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FlatWallWritesTheHeaderAlone()
+        Using d As New FormDriver()
+            d.Check("RadioButton1")
+            Dim lines = Generate(d)
+            Assert.Contains("//Building Style = Flat Wall", lines)
+            Assert.Equal("//West Wall Checked = False", lines(lines.Length - 2))
+            Assert.Equal("", lines.Last())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EachBadFieldGetsItsMessageAndNoFileIsWritten()
+        Dim scad = FormDriver.NewPath("walls.SCAD")
+        Using d As New FormDriver()
+            d.Type("TextBox5", "wide")
+            d.Type("TextBox17", "")
+            d.Click("Button1", scad)
+            Assert.Equal({"House Width Is Not numeric", "Batten Height Is Not numeric"}, d.Messages)
+            Assert.Equal("", d.Text("Notes"))
+        End Using
+        Assert.False(File.Exists(scad))
+    End Sub
+End Class
