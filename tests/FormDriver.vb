@@ -66,6 +66,14 @@ Public NotInheritable Class FormDriver
         answering = False
     End Sub
 
+    ''' <summary>Clicks Generate, saves the script in a new folder and returns its lines.</summary>
+    Public Function Generate() As String()
+        Dim scad = NewPath("walls.SCAD")
+        Click("Button1", scad)
+        Assert.Equal("Process Complete", Text("Notes"))
+        Return File.ReadAllLines(scad)
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Window.Dispose()
     End Sub

@@ -3,19 +3,12 @@
 ''' Expected lines are worked out by hand from the inputs.
 ''' </summary>
 Public Class GenerateTests
-    Private Shared Function Generate(d As FormDriver) As String()
-        Dim scad = FormDriver.NewPath("walls.SCAD")
-        d.Click("Button1", scad)
-        Assert.Equal("Process Complete", d.Text("Notes"))
-        Return File.ReadAllLines(scad)
-    End Function
-
     <Fact>
     Public Sub LogCabinWithNoRoofWritesLogsAtWallHeight()
         Using d As New FormDriver()
             d.Check("RadioButton3")
             d.Find(Of ComboBox)("ComboBox1").SelectedIndex = 15
-            Dim lines = Generate(d)
+            Dim lines = d.Generate()
             Assert.Contains("//Building Style = Log Cabin", lines)
             Assert.Contains("//Roof Angle = 0", lines)
             Assert.Contains("//Log Diameter = 3.50", lines)
@@ -32,7 +25,7 @@ Public Class GenerateTests
         Using d As New FormDriver()
             d.Check("RadioButton5")
             d.Find(Of ComboBox)("ComboBox1").SelectedIndex = 12
-            Dim lines = Generate(d)
+            Dim lines = d.Generate()
             Assert.Contains("//Roof Pitch = Sloped - 30.00°", lines)
             Assert.Contains("//Batten % = 8", lines)
             ' 35 + sin(30° with Pi = 3.141592) × 40
@@ -53,7 +46,7 @@ Public Class GenerateTests
     Public Sub OneWallChosenWritesOnlyThatWall()
         Using d As New FormDriver()
             d.Check("RadioButton8")
-            Dim lines = Generate(d)
+            Dim lines = d.Generate()
             Assert.Contains("//East Wall Checked = True", lines)
             Assert.Contains("//right (East) wall", lines)
             Assert.DoesNotContain("//front (South) wall", lines)
@@ -66,7 +59,7 @@ Public Class GenerateTests
     Public Sub FlatWallWritesTheHeaderAlone()
         Using d As New FormDriver()
             d.Check("RadioButton1")
-            Dim lines = Generate(d)
+            Dim lines = d.Generate()
             Assert.Contains("//Building Style = Flat Wall", lines)
             Assert.Equal("//West Wall Checked = False", lines(lines.Length - 2))
             Assert.Equal("", lines.Last())

@@ -36,12 +36,10 @@ Public Class JobTests
 
     <Fact>
     Public Sub GenerateWritesHeaderAndAllWalls()
-        Dim scad = FormDriver.NewPath("walls.SCAD")
+        Dim lines As String()
         Using d As New FormDriver()
-            d.Click("Button1", scad)
-            Assert.Equal("Process Complete", d.Text("Notes"))
+            lines = d.Generate()
         End Using
-        Dim lines = File.ReadAllLines(scad)
         Assert.StartsWith("//Processing Basic Building ", lines(0))
         Assert.Contains("//Building Style = Clapboard", lines)
         Assert.Contains("//Roof Pitch = Peaked - 30.00°", lines)

@@ -47,13 +47,12 @@ Public Class ParameterTests
     <Fact>
     Public Sub GenerateAfterLoadUsesLoadedValues()
         Dim cfg = FormDriver.NewPath("house.CFG")
-        Dim scad = FormDriver.NewPath("walls.SCAD")
         File.WriteAllLines(cfg, {"TextBox5|60.00", "RadioButton5|TRUE", "ComboBox1|Peaked - 45.00°"})
+        Dim lines As String()
         Using d As New FormDriver()
             d.Click("Button4", cfg)
-            d.Click("Button1", scad)
+            lines = d.Generate()
         End Using
-        Dim lines = File.ReadAllLines(scad)
         Assert.Contains("//Building Style = Board/Batten", lines)
         Assert.Contains("housewidth = 60.00;", lines)
         Assert.Contains("peakheight = wallheight + tan(45.00) * (houselength/2.0);", lines)
