@@ -867,9 +867,9 @@ Public Class Form1
                 If HouseStyle = "Log Cabin" Then
                     RunningHeight = 0
                     Do While RunningHeight < ScadWallHeight
-                        ' Each log adds diameter less offset, 3.5 − 2.0 = 1.5, so 35 rounds up to
-                        ' 36.0. LogDiameter must exceed LogOffset or this loop never ends.
-                        RunningHeight = RunningHeight + LogDiameter - LogOffset
+                        ' Each log adds diameter less overlap, 3.5 − 0.1 = 3.4, so 35 rounds up to
+                        ' 37.4. LogDiameter must exceed LogOverlap or this loop never ends.
+                        RunningHeight = RunningHeight + LogDiameter - LogOverlap
                     Loop
                     BrickOffset = RunningHeight
                 End If
@@ -1283,9 +1283,8 @@ Public Class Form1
         'RoofType
         If RoofType = "Peaked" Then
             PrintLine(1, "backwallheight = " & CStr(WallHeight) & ";")
-            ' For both roof types the loft here rises over the full length: tan(30) × 40 = 23.09,
-            ' peak 58.09.
-            PrintLine(1, "loftheight = tan(" & CStr(RoofAngle) & ")" & " * (houselength);")
+            ' Peaked rises over half the length: tan(30) × 40 / 2 = 11.55, peak 46.55.
+            PrintLine(1, "loftheight = tan(" & CStr(RoofAngle) & ")" & " * (houselength/2.0);")
             PrintLine(1, "peakheight = wallheight + loftheight;")
         End If
 

@@ -21,6 +21,28 @@ Public Class GenerateTests
     End Sub
 
     <Fact>
+    Public Sub LogCabinWithPeakedRoofRisesOverHalfTheLength()
+        ' With the log offset as wide as the log, the course loop must still end: it is run on a
+        ' thread of its own so that a hang fails the test.
+        Dim lines As String() = Nothing
+        Dim run As New Threading.Thread(
+            Sub()
+                Using d As New FormDriver()
+                    d.Check("RadioButton3")
+                    d.Type("TextBox2", "3.50")
+                    lines = d.Generate()
+                End Using
+            End Sub) With {.IsBackground = True}
+        run.SetApartmentState(Threading.ApartmentState.STA)
+        run.Start()
+        Assert.True(run.Join(30000))
+        Assert.Contains("logoffset = 3.50;", lines)
+        ' tan(30) × 40 / 2 = 11.55 at the middle, a slope of 30°.
+        Assert.Contains("loftheight = tan(30.00) * (houselength/2.0);", lines)
+        Assert.Contains("peakheight = wallheight + loftheight;", lines)
+    End Sub
+
+    <Fact>
     Public Sub BoardAndBattenWithSlopedRoofWritesGroovesAndRaisedBackWall()
         Using d As New FormDriver()
             d.Check("RadioButton5")
