@@ -960,9 +960,9 @@ Public Class Form1
 
         'RoofType
         If RoofType = "Sloped" Then
-            ' This value is evaluated in VB, whose Math.Sin takes radians, hence the / 360 × 2π.
-            ' Wall 35, length 40, 30°: 35 + 0.5 × 40 = 55 is written as a literal.
-            PrintLine(1, "backwallheight = " & CStr(WallHeight + Math.Sin((RoofAngle / 360) * 2.0# * Pi) * HouseLength) & ";")
+            ' This value is evaluated in VB, whose Math.Tan takes radians, hence the / 360 × 2π.
+            ' Wall 35, length 40, 30°: 35 + 0.577 × 40 = 58.09 is written as a literal.
+            PrintLine(1, "backwallheight = " & CStr(WallHeight + Math.Tan((RoofAngle / 360) * 2.0# * Pi) * HouseLength) & ";")
             ' Sloped rises over the full length: 35 + tan(30) × 40 = 58.09.
             PrintLine(1, "peakheight = wallheight + tan(" & CStr(RoofAngle) & ")" & " * (houselength);")
         End If
@@ -1290,7 +1290,7 @@ Public Class Form1
 
         'RoofType
         If RoofType = "Sloped" Then
-            PrintLine(1, "backwallheight = " & CStr(WallHeight + Math.Sin((RoofAngle / 360) * 2.0# * Pi) * HouseLength) & ";")
+            PrintLine(1, "backwallheight = " & CStr(WallHeight + Math.Tan((RoofAngle / 360) * 2.0# * Pi) * HouseLength) & ";")
             PrintLine(1, "loftheight = tan(" & CStr(RoofAngle) & ")" & " * (houselength);")
             PrintLine(1, "peakheight = wallheight + loftheight;")
         End If
@@ -1534,7 +1534,7 @@ Public Class Form1
 
         'RoofType
         If RoofType = "Sloped" Then
-            PrintLine(1, "backwallheight = " & CStr(WallHeight + Math.Sin((RoofAngle / 360) * 2.0# * Pi) * HouseLength) & ";")
+            PrintLine(1, "backwallheight = " & CStr(WallHeight + Math.Tan((RoofAngle / 360) * 2.0# * Pi) * HouseLength) & ";")
             PrintLine(1, "peakheight = wallheight + tan(" & CStr(RoofAngle) & ")" & " * (houselength);")
         End If
 

@@ -43,6 +43,18 @@ Public Class GenerateTests
     End Sub
 
     <Fact>
+    Public Sub SlopedBackWallRisesAsHighAsTheSideWalls()
+        ' The side walls rise by tan(30) × 40 to 58.09 at the back; Board/Batten is checked below.
+        For Each style In {"RadioButton2", "RadioButton3"}
+            Using d As New FormDriver()
+                d.Check(style)
+                d.Find(Of ComboBox)("ComboBox1").SelectedIndex = 12
+                Assert.StartsWith("backwallheight = 58.09", d.Generate().Single(Function(l) l.StartsWith("backwallheight")))
+            End Using
+        Next
+    End Sub
+
+    <Fact>
     Public Sub BoardAndBattenWithSlopedRoofWritesGroovesAndRaisedBackWall()
         Using d As New FormDriver()
             d.Check("RadioButton5")
@@ -50,8 +62,8 @@ Public Class GenerateTests
             Dim lines = d.Generate()
             Assert.Contains("//Roof Pitch = Sloped - 30.00°", lines)
             Assert.Contains("//Batten % = 8", lines)
-            ' 35 + sin(30° with Pi = 3.141592) × 40
-            Assert.StartsWith("backwallheight = 54.999996", lines.Single(Function(l) l.StartsWith("backwallheight")))
+            ' 35 + tan(30° with Pi = 3.141592) × 40, as high as the side walls at the back
+            Assert.StartsWith("backwallheight = 58.09", lines.Single(Function(l) l.StartsWith("backwallheight")))
             Assert.Contains("peakheight = wallheight + tan(30.00) * (houselength);", lines)
             ' 80 / 6 leaves 2.00 over, 1.00 at each end, less half of 8% of 6: grooves at 0.76,
             ' 6.76 … 78.76, fourteen on the south wall and fourteen on the north.
