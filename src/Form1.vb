@@ -450,18 +450,11 @@ Public Class Form1
     ''' </summary>
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Dim Instring, ItemName, ItemValue As String
-        Dim ItemType As String
-        Dim TT, Ten As String
         Dim I As Integer
-        Dim Check As Boolean
         Dim myCtl As TextBox
-        Check = False
 
         ItemName = ""
         ItemValue = ""
-        Ten = ""
-        ItemType = ""
-        TT = "|"
         Instring = ""
         I = 0
         OpenFileDialog1.FileName = "*.cfg"
@@ -481,7 +474,7 @@ Public Class Form1
                 'Get next line from file
                 Input(1, Instring)
                 'Extract item name and value
-                I = InStr(Instring, TT)
+                I = InStr(Instring, "|")
                 If I > 0 Then
                     ItemName = Mid(Instring, 1, I - 1)
                     ' Values longer than 999 characters are cut to 999.
@@ -491,18 +484,14 @@ Public Class Form1
                 End If
                 'Find if a TextBox
                 If Mid(ItemName, 1, 7) = "TextBox" Then 'SetTextBoxes
-                    ItemType = "TextBox"
                     ' Find if ctl item in panel
                     For Each myCtl In Me.Controls.OfType(Of TextBox)()
-                        Ten = myCtl.Name
-                        If Ten = ItemName Then myCtl.Text = ItemValue
+                        If myCtl.Name = ItemName Then myCtl.Text = ItemValue
                     Next
                 End If
-                If Mid(ItemName, 1, 8) = "CheckBox" Then
-                    ItemType = "Checkbox" 'SetCheckBoxes
+                If Mid(ItemName, 1, 8) = "CheckBox" Then 'SetCheckBoxes
                     For Each myChk As CheckBox In Me.Controls.OfType(Of CheckBox)()
-                        Ten = myChk.Name
-                        If Ten = ItemName Then
+                        If myChk.Name = ItemName Then
                             If ItemValue = "Checked" Then myChk.Checked = True
                             If ItemValue = "Unchecked" Then myChk.Checked = False
                         End If
@@ -594,12 +583,9 @@ Public Class Form1
                 End If
 
                 If Mid(ItemName, 1, 8) = "ComboBox" Then 'SetComboBoxes
-                    ItemType = "ComboBox"
-
                     Dim myCBX As ComboBox
                     For Each myCBX In Me.Controls.OfType(Of ComboBox)()
-                        Ten = myCBX.Name
-                        If Ten = ItemName Then
+                        If myCBX.Name = ItemName Then
                             ' Setting Text does not re-run the roof parsing. Generate reads
                             ' RoofType and RoofAngle from this text when clicked.
                             myCBX.Text = ItemValue
