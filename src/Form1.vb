@@ -833,9 +833,7 @@ Public Class Form1
 
                 PrintLine(1, "")
                 Dim BrickOffset As Decimal
-                Dim ScadWallHeight As Decimal
                 Dim RunningHeight As Decimal
-                ScadWallHeight = WallHeight
                 If HouseStyle = "Flat Wall" Then
                     BrickOffset = WallHeight
 
@@ -844,7 +842,7 @@ Public Class Form1
                     RunningHeight = 0
                     ' Rounds the wall up to whole courses: 35 with 2.33 boards takes 16 courses,
                     ' reaching 37.28. ClapBoardHeight must be positive or this loop never ends.
-                    Do While RunningHeight < ScadWallHeight
+                    Do While RunningHeight < WallHeight
                         RunningHeight = RunningHeight + ClapBoardHeight
                     Loop
                     BrickOffset = RunningHeight
@@ -852,7 +850,7 @@ Public Class Form1
 
                 If HouseStyle = "Log Cabin" Then
                     RunningHeight = 0
-                    Do While RunningHeight < ScadWallHeight
+                    Do While RunningHeight < WallHeight
                         ' Each log adds diameter less overlap, 3.5 − 0.1 = 3.4, so 35 rounds up to
                         ' 37.4. LogDiameter must exceed LogOverlap or this loop never ends.
                         RunningHeight = RunningHeight + LogDiameter - LogOverlap
@@ -862,7 +860,7 @@ Public Class Form1
 
                 If HouseStyle = "Brick" Then
                     RunningHeight = 0
-                    Do While RunningHeight < ScadWallHeight
+                    Do While RunningHeight < WallHeight
                         ' Brick plus mortar is 0.87 + 0.29 = 1.16 per course, so 31 courses reach
                         ' 35.96. The last joint is then dropped, giving 35.67.
                         RunningHeight = RunningHeight + BrickHeight + MortarWidth   'brickheight + mortarwidth
