@@ -930,7 +930,7 @@ Public Class Form1
         PrintLine(1, "houselength = " & CStr(HouseLength) & ";")
         PrintLine(1, "housewidth = " & CStr(HouseWidth) & ";")
         PrintLine(1, "wallheight = " & CStr(WallHeight) & ";")
-        PrintLine(1, "rooftype = " + Chr(34) + CStr(RoofType) + Chr(34) + ";")
+        PrintLine(1, "rooftype = " + Chr(34) + RoofType + Chr(34) + ";")
         PrintLine(1, "battenpercent = " & CStr(BattenPerCent) & "; ")
         PrintLine(1, "boardwidth = " & CStr(Boardwidth) & "; ")
 
@@ -1008,7 +1008,7 @@ Public Class Form1
             ' Grooves repeat every Boardwidth from the first offset until they reach HouseWidth.
             ' With the defaults that is 0.76, 6.76 … 78.76, fourteen in all.
             Do Until BoardStart >= HouseWidth
-                PrintLine(1, "   translate([" & CStr(BoardStart) & ", " & CStr(0) & ", 0])")
+                PrintLine(1, "   translate([" & CStr(BoardStart) & ", 0, 0])")
                 PrintLine(1, "      cube([" & CStr(Ibsize) & ", " & CStr(Ibsize) & ", " & CStr(WallHeight) & "]);")
                 BoardStart = BoardStart + Boardwidth
             Loop
@@ -1188,7 +1188,7 @@ Public Class Form1
 
             BoardStart = BoardEnd
             Do Until BoardStart >= HouseLength
-                PrintLine(1, "   translate([" & CStr(0) & ", " & CStr(BoardStart) & ", 0])")
+                PrintLine(1, "   translate([0, " & CStr(BoardStart) & ", 0])")
                 PrintLine(1, "      cube([" & CStr(Ibsize) & ", " & CStr(Ibsize) & ", peakheight ]);")
                 BoardStart = BoardStart + Boardwidth
             Loop
@@ -1262,7 +1262,7 @@ Public Class Form1
         PrintLine(1, "houselength = " & CStr(HouseLength) & ";")
         PrintLine(1, "housewidth = " & CStr(HouseWidth) & ";")
         PrintLine(1, "wallheight = " & CStr(WallHeight) & ";")
-        PrintLine(1, "rooftype = " + Chr(34) + CStr(RoofType) + Chr(34) + ";")
+        PrintLine(1, "rooftype = " + Chr(34) + RoofType + Chr(34) + ";")
 
         'RoofType
         If RoofType = "Peaked" Then
@@ -1508,7 +1508,7 @@ Public Class Form1
         PrintLine(1, "houselength = " & CStr(HouseLength) & ";")
         PrintLine(1, "housewidth = " & CStr(HouseWidth) & ";")
         PrintLine(1, "wallheight = " & CStr(WallHeight) & ";")
-        PrintLine(1, "rooftype = " + Chr(34) + CStr(RoofType) + Chr(34) + ";")
+        PrintLine(1, "rooftype = " + Chr(34) + RoofType + Chr(34) + ";")
 
         'RoofType
         If RoofType = "Peaked" Then
